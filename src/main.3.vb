@@ -293,7 +293,7 @@ Partial Public Class main
 
         If Val(Lab75.Text) > Val(txtEnviUpper.Text) Or Val(Lab75.Text) < Val(txtEnviLower.Text) Then
             If chkEASound.Checked Then
-                Dim sThread As New System.Threading.Thread(AddressOf PlaySound1)
+                Dim sThread As New System.Threading.Thread(AddressOf PlaySound)
                 sThread.IsBackground = True
                 sThread.Start(txtEWavPath.Text)
             End If
@@ -307,6 +307,29 @@ Partial Public Class main
             MaXMinAverage_firstData()
         End If
 
+    End Sub
+
+    ''' <summary>
+    ''' Plays the alarm .wav to its end on the calling (background) thread. A missing file or
+    ''' sound device is caught, so the alarm thread never ends the program.
+    ''' </summary>
+    Public Sub PlaySound(ByVal wavPath As Object)
+        Try
+            Using player As New System.Media.SoundPlayer(CStr(wavPath))
+                player.PlaySync()
+            End Using
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Starts the alarm program. An empty or missing path is caught and reading goes on.
+    ''' </summary>
+    Public Sub executeFile(ByVal path As String)
+        Try
+            Process.Start(path)
+        Catch ex As Exception
+        End Try
     End Sub
 
     Public Sub threadRead()
@@ -472,15 +495,14 @@ Partial Public Class main
         ' Each send runs on its own background thread and receives timeString, which has the
         ' timestamp appended.
         If rabSendserial.Checked Then
-            Dim sThread As New System.Threading.Thread(AddressOf sendserial)
+            Dim sThread As New System.Threading.Thread(AddressOf sendEmial)
             sThread.IsBackground = True
             sThread.Start(timeString)
         ElseIf rabSendAlarm.Checked Then
-            ' With the thermocouple in error, only the ambient limits decide, and the mail goes
-            ' through sendserial2.
+            ' With the thermocouple in error, only the ambient limits decide.
             If Lab1000.Text = "ERRtype" Then
                 If Val(Lab75.Text) <= Val(txtEnviLower.Text) Or Val(Lab75.Text) >= Val(txtEnviUpper.Text) Then
-                    Dim sThread As New System.Threading.Thread(AddressOf sendserial2)
+                    Dim sThread As New System.Threading.Thread(AddressOf sendEmial)
                     sThread.IsBackground = True
                     sThread.Start(timeString)
                 End If
@@ -497,6 +519,8 @@ Partial Public Class main
         End If
     End Sub
 
+
+    Delegate Sub SetTextCallback(ByVal [text] As String)
 
     Private Sub SetText(ByVal [text] As String)
         ' InvokeRequired required compares the thread ID of the
