@@ -1,0 +1,205 @@
+' One test a job of shared/JOBS.md, through main as the program itself joins it.
+Public Class JobTests
+
+    <Fact>
+    Public Sub Job01_Start_ShowsSplashFromAssemblyInfoThenMain()
+        Fresh()
+        Dim splash As String = Nothing
+        Dim mainSeen As Boolean = False
+        Using watch As New Timer With {.Interval = 20}
+            AddHandler watch.Tick, Sub()
+                                       For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                           Dim s As DLH1000.SplashScreen1 = TryCast(f, DLH1000.SplashScreen1)
+                                           If s IsNot Nothing AndAlso Not s.Version.Text.Contains("{") Then splash = s.ApplicationTitle.Text & "|" & s.Version.Text & "|" & s.Copyright.Text
+                                           If TypeOf f Is DLH1000.main AndAlso f.Visible Then
+                                               mainSeen = True
+                                               f.Close()
+                                           End If
+                                       Next
+                                   End Sub
+            watch.Start()
+            Call New DLH1000.My.MyApplication().Run(New String() {})
+        End Using
+        Assert.Equal("DLH1000|版本 1.02|Copyright © vendor.example", splash)
+        Assert.True(mainSeen)
+    End Sub
+
+    <Fact>
+    Public Sub Job02_FirstRun_AsksForLanguageOnceAndKeepsIt()
+        Fresh()
+        Settings.firstRunProgramer = True
+        Settings.Save()
+        Dim f As DLH1000.main
+        Using d As New Dialogs(Sub(dialog)
+                                   Dim choice As DLH1000.FormFirsSelectLanguage = dialog
+                                   choice.cboLanguage.SelectedIndex = 1
+                                   choice.OK_Button.PerformClick()
+                               End Sub)
+            f = OpenMain()
+            Assert.Single(d.Seen)
+        End Using
+        Assert.Equal("Chinese", DLH1000.LanguageSwitch.ReadDefaultLanguage())
+        Assert.Equal(1, f.cboLanguage.SelectedIndex)
+        f.Close()
+        Settings.Reload()
+        Assert.False(Settings.firstRunProgramer)
+        Using d As New Dialogs()
+            f = OpenMain()
+            Until(Function() False, 0.3)
+            Assert.Empty(d.Seen)
+        End Using
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Job03_Texts_ComeFromTheLanguageFileAndEnglishWhereItIsMissing()
+        Fresh()
+        DLH1000.LanguageSwitch.WriteDefaultLanguage("French")
+        Dim f As DLH1000.main = OpenMain()
+        Assert.Equal({"No.", "Time", "Thermocouple", "Environment"}, f.DataGridView1.Columns.Cast(Of DataGridViewColumn).Select(Function(c) c.HeaderText))
+        Assert.True(Until(Function() f.Lab_AV.Text <> "Avg Temp:"))
+        Assert.Equal("Avg Temp:20.25", f.Lab_AV.Text)
+        f.Close()
+    End Sub
+
+    <Theory>
+    <InlineData(Nothing, Nothing, "COM3", "Waiting", 0)>
+    <InlineData("-1", Nothing, "Open error", "Waiting", 1)>
+    <InlineData("0", Nothing, "Device error", "Waiting", 1)>
+    <InlineData(Nothing, "0x10", "COM3", "ERRtype", 0)>
+    Public Sub Job05_Device_IsOpenedAndChecked(port As String, id As String, com As String, state As String, boxes As Integer)
+        Fresh()
+        Environment.SetEnvironmentVariable("TH1000_PORT", port)
+        Environment.SetEnvironmentVariable("TH1000_ID", id)
+        Using d As New Dialogs()
+            Dim f As DLH1000.main = OpenMain()
+            Assert.Equal(com, f.cboCOM.Text, ignoreCase:=True)
+            Assert.Equal(state, f.Lab1000.Text)
+            Assert.Equal(state <> "ERRtype", f.rabRead.Checked AndAlso f.Timer_sensor.Enabled)
+            Assert.Equal(boxes, d.Seen.Count)
+            f.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Job06_Reading_IsSmoothedCalibratedAndSummed()
+        Fresh("30 20", "34 24")
+        Settings.ThermometerOffset = -1
+        Settings.ThermometerGain = 1.5
+        Settings.errorT1000 = 0.25
+        Settings.EnvironmentOffset = 1
+        Settings.EnvironmentGain = 2
+        Settings.ErrorRepair = 0.5
+        Dim f As DLH1000.main = OpenMain()
+        ' raw 30/20, then 34/24 smoothed with them to 32/22; each offset, gain, then repair
+        Assert.True(Until(Function() f.Lab1000.Text = "46.75 C"))
+        Assert.Equal("46.50 C", f.Lab75.Text)
+        Assert.Equal("Max Temp:46.75", f.Lab1000max.Text)
+        Assert.Equal("Max Temp:46.50", f.Lab_max.Text)
+        Assert.Equal("Min Temp:42.50", f.Lab_min.Text)
+        Assert.Equal("Avg Temp:44.5", f.Lab_AV.Text)
+        Assert.Equal("46.75 C", f.NotifyIcon1.Text)
+        f.Close()
+    End Sub
+
+    <Theory>
+    <InlineData("100 0", 1, "212.00 F", "32.00 F")>
+    <InlineData("1023.75 20", 0, "ERRtype", "20.00 C")>
+    Public Sub Job06_Reading_ShowsTheUnitAndTheThermocoupleError(line As String, unit As Integer, thermocouple As String, environment As String)
+        Fresh(line)
+        Settings.Temp_UnitCF = unit
+        Dim f As DLH1000.main = OpenMain()
+        Assert.True(Until(Function() f.Lab75.Text = environment))
+        Assert.Equal(thermocouple, f.Lab1000.Text)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Job06_Reading_StopsOnStopAndOnADeviceError()
+        Fresh()
+        Dim f As DLH1000.main = OpenMain()
+        f.rabStop.Checked = True
+        Assert.False(f.Timer_sensor.Enabled)
+        f.rabRead.Checked = True
+        Assert.True(f.Timer_sensor.Enabled)
+        Environment.SetEnvironmentVariable("TH1000_ERR", "2")
+        Using d As New Dialogs()
+            Assert.True(Until(Function() f.rabStop.Checked))
+            Assert.False(f.Timer_sensor.Enabled)
+            Assert.Single(d.Seen)
+        End Using
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Job08_Logging_AddsGridRowCurvePointAndCsvRow()
+        Dim dir As String = Fresh()
+        Settings.RecordFile = True
+        Dim f As DLH1000.main = OpenMain()
+        Assert.True(Until(Function() f.DataGridView1.Rows.Count > 2))
+        Dim row As DataGridViewRow = f.DataGridView1.Rows(0)
+        Assert.Equal({"1", "25.50 C", "20.25 C"}, {row.Cells(0).Value.ToString(), row.Cells(2).Value, row.Cells(3).Value})
+        Assert.True(f.TChart1.Series(0).Points.Count >= 2)
+        Assert.Equal(20.25F, f.TChart1.Series(0).Points(0).Y)
+        Assert.Equal(25.5F, f.TChart1.Series(1).Points(0).Y)
+        f.Close()
+        Dim csv() As String = File.ReadAllLines(Directory.GetFiles(dir, "DLH1000*.csv").Single())
+        Assert.StartsWith("NO,", csv(0))
+        Assert.Contains(csv, Function(l) l.StartsWith("1    ") AndAlso l.EndsWith("25.50 C      20.25 C"))
+    End Sub
+
+    <Fact>
+    Public Sub Job09_ShowData_ShowsTheChosenCsv()
+        Dim dir As String = Fresh()
+        Dim csv As String = Path.Combine(dir, "DLH1000-old.csv")
+        File.WriteAllText(csv, "NO,       DateTime" & vbLf & "1    then   25.50 C" & vbLf)
+        Dim f As DLH1000.main = OpenMain()
+        f.TabControl1.SelectedTab = f.tabShowData
+        Using New Dialogs(Sub(dialog) ChooseFile(dialog, csv))
+            f.btnBrowse.PerformClick()
+        End Using
+        Assert.Equal(File.ReadAllText(csv).TrimEnd(), f.RBox.Text.TrimEnd())
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Job10_Email_ReportIsSentOverSmtpAndSettingsKept()
+        Fresh()
+        Using server As New SmtpListener()
+            Dim f As DLH1000.main = OpenMain()
+            Assert.True(Until(Function() f.Lab75.Text = "20.25 C"))
+            f.TBhost.Text = "localhost"
+            f.TBemail.Text = "logger@localhost"
+            f.TBreceiveEmail.Text = "lab@localhost"
+            f.txtprefix.Text = "Lab 2"
+            f.rabSendserial.Checked = True
+            f.timer_Email.Interval = 1500
+            f.rabEmailSend.Checked = True
+            Assert.True(Until(Function() f.labSendRatio.Text <> "0 success/0 total", 15))
+            f.rabEmailStop.Checked = True
+            Assert.Equal("1 success/1 total", f.labSendRatio.Text)
+            Dim mail As String = server.Mails.Single()
+            Assert.Contains("Subject: Lab 2", mail)
+            Dim body As String = Text.Encoding.UTF8.GetString(Convert.FromBase64String(mail.Substring(mail.IndexOf(vbLf & vbLf))))
+            Assert.StartsWith("DLH1000:Thermocouple:25.50 C Environment:20.25 C  Time:", body)
+            f.TabControl1.SelectedTab = f.tabEmail
+            Using d As New Dialogs()
+                f.btnSaveSetting.PerformClick()
+                Assert.Single(d.Seen)
+            End Using
+            f.Close()
+        End Using
+        Dim again As DLH1000.main = OpenMain()
+        Assert.Equal({"localhost", "logger@localhost", "lab@localhost", "Lab 2"}, {again.TBhost.Text, again.TBemail.Text, again.TBreceiveEmail.Text, again.txtprefix.Text})
+        Assert.True(again.rabSendserial.Checked)
+        again.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Job13_Exit_ClosesTheWindow()
+        Fresh()
+        Dim f As DLH1000.main = OpenMain()
+        f.btnExit.PerformClick()
+        Assert.True(f.IsDisposed)
+    End Sub
+End Class
