@@ -269,8 +269,8 @@ Partial Public Class main
         Else
 
 
-            Lab1000min.Text = indexHtValue(htShowText, "Max") & Format(min1000, "0.00")
-            Lab1000max.Text = indexHtValue(htShowText, "Min") & Format(max1000, "0.00")
+            Lab1000min.Text = indexHtValue(htShowText, "Min") & Format(min1000, "0.00")
+            Lab1000max.Text = indexHtValue(htShowText, "Max") & Format(max1000, "0.00")
             Lab1000ave.Text = indexHtValue(htShowText, "Avg") & Format(av1000, "0.00")
         End If
 
@@ -288,6 +288,13 @@ Partial Public Class main
 
 
         Me.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Every way of closing the window releases the device.
+    ''' </summary>
+    Private Sub main_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        PublicSPContorl.FreeSensor()
     End Sub
 
     Private Sub MenuRestore_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)

@@ -127,7 +127,7 @@ Partial Public Class main
     End Sub
 
 
-    Private Sub RB2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RB2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rabUnitC.CheckedChanged, rabUnitF.CheckedChanged
         ' Only changes the in-memory setting. It is saved by OK_Button_Click.
         If rabUnitC.Checked = True Then My.Settings.Temp_UnitCF = 0
         If rabUnitF.Checked = True Then My.Settings.Temp_UnitCF = 1
@@ -436,6 +436,54 @@ Partial Public Class main
     End Sub
 
 
+    ''' <summary>
+    ''' The "..." buttons of the alarms: the chosen .wav or .exe fills its box and is kept in its
+    ''' setting, which Form1_Load reads back.
+    ''' </summary>
+    Private Sub btnAlarmBro_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTWavBro.Click, btnTExeBro.Click, btnEWavBro.Click, btnEExeBro.Click
+        Dim txtPath As TextBox
+        Dim settingName As String
+        If sender Is btnTWavBro Then
+            txtPath = txtTWavPath : settingName = "soundTWavPath"
+        ElseIf sender Is btnTExeBro Then
+            txtPath = txtTExePath : settingName = "exeTPath"
+        ElseIf sender Is btnEWavBro Then
+            txtPath = txtEWavPath : settingName = "soundEWavPath"
+        Else
+            txtPath = txtEExePath : settingName = "exeEPath"
+        End If
+        Dim openFileDialog1 As New OpenFileDialog()
+        If settingName.StartsWith("sound") Then
+            openFileDialog1.Filter = "Wav files (*.wav)|*.wav"
+        Else
+            openFileDialog1.Filter = "Exe files (*.exe)|*.exe"
+        End If
+        openFileDialog1.FilterIndex = 1
+        openFileDialog1.ShowDialog()
+        If openFileDialog1.FileName <> "" Then
+            txtPath.Text = openFileDialog1.FileName
+            My.Settings(settingName) = openFileDialog1.FileName
+            My.Settings.Save()
+        End If
+    End Sub
+
+    Private Sub chkAlarm_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkTASound.CheckedChanged, chkTAExe.CheckedChanged, chkEASound.CheckedChanged, chkEAExe.CheckedChanged
+        If isFormLoadOver = True Then
+            My.Settings.TSoundAlarm = chkTASound.Checked
+            My.Settings.TExeAlarm = chkTAExe.Checked
+            My.Settings.ESoundAlarm = chkEASound.Checked
+            My.Settings.EExeAlarm = chkEAExe.Checked
+            My.Settings.Save()
+        End If
+    End Sub
+
+    Private Sub rabLogAuto_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rabLogAuto.CheckedChanged
+        If isFormLoadOver = True Then
+            My.Settings.RunStartUp = rabLogAuto.Checked
+            My.Settings.Save()
+        End If
+    End Sub
+
     Private Sub cbCOM_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If isFormLoadOver = True Then
             currDev = cboCOM.SelectedIndex
@@ -594,8 +642,8 @@ Partial Public Class main
 
     Private Sub numEmail_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nudEmail.ValueChanged
         If isFormLoadOver = True Then
-            ' Seconds to milliseconds. Saved at once, but only after load.
-            timer_Email.Interval = nudEmail.Value * 1000
+            ' Minutes to milliseconds, as in Form1_Load. Saved at once, but only after load.
+            timer_Email.Interval = nudEmail.Value * 60 * 1000
             My.Settings.SendMailTick = nudEmail.Value
             My.Settings.Save()
         End If
@@ -603,7 +651,7 @@ Partial Public Class main
 
     End Sub
 
-    Private Sub NUD_record_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub NUD_record_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nudRecord.ValueChanged
         If isFormLoadOver = True Then
             My.Settings.RecordingInterval = nudRecord.Value
             TimerLogData.Interval = nudRecord.Value * 1000
@@ -612,7 +660,7 @@ Partial Public Class main
 
     End Sub
 
-    Private Sub btnSaveDir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSaveDir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveDir.Click
         FolderBrowserDialog1.SelectedPath = txtSaveDir.Text
         FolderBrowserDialog1.ShowDialog()
         ' On cancel, SelectedPath keeps the preset, so the text is unchanged.

@@ -95,6 +95,7 @@ Public Class JobTests
         Assert.True(Until(Function() f.Lab1000.Text = "46.75 C"))
         Assert.Equal("46.50 C", f.Lab75.Text)
         Assert.Equal("Max Temp:46.75", f.Lab1000max.Text)
+        Assert.Equal("Min Temp:43.75", f.Lab1000min.Text)
         Assert.Equal("Max Temp:46.50", f.Lab_max.Text)
         Assert.Equal("Min Temp:42.50", f.Lab_min.Text)
         Assert.Equal("Avg Temp:44.5", f.Lab_AV.Text)
@@ -129,6 +130,29 @@ Public Class JobTests
             Assert.Single(d.Seen)
         End Using
         f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Job07_Alarm_RunsTheChosenProgramPastALimitAndKeepsTheChoice()
+        Dim dir As String = Fresh()
+        Dim program As String = Path.Combine(dir, "alarm.exe")
+        Dim marker As String = Path.Combine(dir, "alarm-ran")
+        File.WriteAllText(program, "#!/bin/sh" & vbLf & "touch '" & marker & "'" & vbLf)
+        Process.Start("chmod", "+x " & program).WaitForExit()
+        Dim f As DLH1000.main = OpenMain()
+        f.TabControl1.SelectedTab = f.tabSetting
+        Using New Dialogs(Sub(dialog) ChooseFile(dialog, program))
+            f.btnTExeBro.PerformClick()
+        End Using
+        f.chkTAExe.Checked = True
+        f.txtTherUpper.Text = "25"
+        Assert.True(Until(Function() File.Exists(marker)))
+        f.Close()
+        Dim again As DLH1000.main = OpenMain()
+        Assert.Equal(program, again.txtTExePath.Text)
+        Assert.True(again.chkTAExe.Checked)
+        Assert.False(again.chkTASound.Checked)
+        again.Close()
     End Sub
 
     <Fact>
@@ -192,6 +216,47 @@ Public Class JobTests
         Dim again As DLH1000.main = OpenMain()
         Assert.Equal({"localhost", "logger@localhost", "lab@localhost", "Lab 2"}, {again.TBhost.Text, again.TBemail.Text, again.TBreceiveEmail.Text, again.txtprefix.Text})
         Assert.True(again.rabSendserial.Checked)
+        again.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Job11_Settings_SaveFolderChosenAndSavedIsWhereTheCsvLands()
+        Dim dir As String = Fresh()
+        Dim chosen As String = Directory.CreateDirectory(Path.Combine(dir, "chosen")).FullName
+        Dim f As DLH1000.main = OpenMain()
+        f.TabControl1.SelectedTab = f.tabSetting
+        Using New Dialogs(Sub(dialog) ChooseSubfolder(dialog, "chosen"))
+            f.btnSaveDir.PerformClick()
+        End Using
+        Assert.Equal(chosen, f.txtSaveDir.Text)
+        f.rabRecordFile.Checked = True
+        Using d As New Dialogs()
+            f.btnOK.PerformClick()
+            Assert.Single(d.Seen)
+        End Using
+        Assert.True(Until(Function() Directory.GetFiles(chosen, "DLH1000*.csv").Any()))
+        ' a non-numeric entry stops the save before it is kept
+        f.txtTherUpper.Text = "abc"
+        f.txtEnviUpper.Text = "33"
+        Using d As New Dialogs()
+            f.btnOK.PerformClick()
+            Assert.Empty(d.Seen)
+        End Using
+        f.Close()
+        Settings.Reload()
+        Assert.Equal({chosen, "100", "40"}, {Settings.SaveDir, Settings.TherUpper.ToString(), Settings.EnviUpper.ToString()})
+    End Sub
+
+    <Fact>
+    Public Sub Job12_StartupMode_AutoLogStartsLoggingMailAndRecording()
+        Fresh()
+        Dim f As DLH1000.main = OpenMain()
+        f.rabLogAuto.Checked = True
+        f.Close()
+        Dim again As DLH1000.main = OpenMain()
+        Assert.True(again.rabLogAuto.Checked)
+        Assert.True(again.rabEmailSend.Checked AndAlso again.timer_Email.Enabled)
+        Assert.True(again.rabRecordFile.Checked)
         again.Close()
     End Sub
 

@@ -11,16 +11,24 @@ Module Ui
     End Property
 
     ''' <summary>
-    ''' Default settings in English with the first run behind; reading and recording every second,
-    ''' saving to a new folder; the device stand-in on COM3 reading the given lines.
+    ''' No window left open; default settings in English with the first run behind; reading and
+    ''' recording every second, saving to a new folder (under the home folder, where Mono's folder
+    ''' dialog finds it); the device stand-in on COM3 reading the given lines.
     ''' </summary>
     Public Function Fresh(ParamArray readings() As String) As String
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            f.Close()
+        Next
         Settings.Reset()
         Settings.firstRunProgramer = False
         Settings.ReadingInterval = 1
         Settings.RecordingInterval = 1
-        Dim dir As String = Path.Combine(Path.GetTempPath(), "dlh1000-" & Guid.NewGuid().ToString("N"))
-        Directory.CreateDirectory(dir)
+        Dim home As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal)
+        ' Mono's file dialog opens on the desktop folder and stops on a warning where it is missing.
+        Directory.CreateDirectory(Path.Combine(home, "Desktop"))
+        Dim root As String = Path.Combine(home, "dlh1000-tests")
+        If Directory.Exists(root) Then Directory.Delete(root, True)
+        Dim dir As String = Directory.CreateDirectory(Path.Combine(root, Guid.NewGuid().ToString("N"))).FullName
         Settings.SaveDir = dir
         Settings.Save()
         DLH1000.LanguageSwitch.WriteDefaultLanguage("English")
@@ -53,24 +61,34 @@ Module Ui
     End Function
 
     ''' <summary>
-    ''' Answers every modal dialog the program opens while it is in force (message boxes, file
-    ''' dialogs, the first-run language choice) with the given action, and keeps their texts.
+    ''' While in force, answers the modal dialog the program opens (file dialogs, the
+    ''' first-run language choice) with the given action, closes message boxes, and keeps the
+    ''' texts of each. The action runs after the tick, so that the tick can close a message box
+    ''' the action opens, and again while its dialog stays open.
     ''' </summary>
     Public Class Dialogs
         Implements IDisposable
         Private ReadOnly tick As New Timer With {.Interval = 50}
         Public ReadOnly Seen As New List(Of String)
+        Private ReadOnly answered As New HashSet(Of Form)
+        Private answering As Boolean
 
         Public Sub New(Optional ByVal answer As Action(Of Form) = Nothing)
             AddHandler tick.Tick, Sub()
-                                      For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                          If f.Modal AndAlso f.Visible Then
-                                              tick.Stop()
-                                              Seen.Add(f.GetType().Name & ":" & String.Join("|", AllControls(f).Select(Function(c) c.Text)))
-                                              If answer Is Nothing Then f.Close() Else answer(f)
-                                              tick.Start()
-                                          End If
+                                      Dim open As List(Of Form) = Application.OpenForms.Cast(Of Form).Where(Function(o) o.Modal AndAlso o.Visible).ToList()
+                                      For Each f As Form In open
+                                          If answered.Add(f) Then Seen.Add(f.GetType().Name & ":" & String.Join("|", AllControls(f).Select(Function(c) c.Text)))
                                       Next
+                                      Dim box As Form = open.FirstOrDefault(Function(o) answer Is Nothing OrElse o.GetType().Name = "MessageBoxForm")
+                                      If box IsNot Nothing Then
+                                          box.Close()
+                                      ElseIf open.Count > 0 AndAlso Not answering Then
+                                          answering = True
+                                          open.Last().BeginInvoke(Sub()
+                                                                      answer(open.Last())
+                                                                      answering = False
+                                                                  End Sub)
+                                      End If
                                   End Sub
             tick.Start()
         End Sub
@@ -87,6 +105,18 @@ Module Ui
     ''' <summary>Types a path into an open file dialog and presses its Open button.</summary>
     Public Sub ChooseFile(ByVal dialog As Form, ByVal fileName As String)
         AllControls(dialog).OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = fileName
-        AllControls(dialog).OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = "Open").PerformClick()
+        Press(dialog, "Open")
+    End Sub
+
+    ''' <summary>Picks a subfolder of the preset folder in an open folder dialog and presses OK.</summary>
+    Public Sub ChooseSubfolder(ByVal dialog As Form, ByVal name As String)
+        Dim tree As TreeView = AllControls(dialog).OfType(Of TreeView).Single()
+        tree.SelectedNode.Expand()
+        tree.SelectedNode = tree.SelectedNode.Nodes.Cast(Of TreeNode).First(Function(n) n.Text = name)
+        Press(dialog, "OK")
+    End Sub
+
+    Private Sub Press(ByVal dialog As Form, ByVal text As String)
+        AllControls(dialog).OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = text).PerformClick()
     End Sub
 End Module
