@@ -484,6 +484,22 @@ Partial Public Class main
         End If
     End Sub
 
+    ''' <summary>
+    ''' Keeps the chosen language (settings and LanguageDefine.xml) and shows the window in it.
+    ''' </summary>
+    Private Sub cboLanguage_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboLanguage.SelectedIndexChanged
+        If isFormLoadOver = True Then
+            My.Settings.Language = cboLanguage.SelectedIndex
+            LanguageSwitch.WriteDefaultLanguage(cboLanguage.SelectedValue)
+            My.Settings.Save()
+            LanguageSwitch.getNames(Me, cboLanguage.SelectedValue)
+            htShowText = LanguageSwitch.ReadShowTextResource(Me.Name, cboLanguage.SelectedValue)
+            For Each column As DataGridViewColumn In DataGridView1.Columns
+                column.HeaderText = indexHtValue(htShowText, column.Name)
+            Next
+        End If
+    End Sub
+
     Private Sub cbCOM_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If isFormLoadOver = True Then
             currDev = cboCOM.SelectedIndex

@@ -40,6 +40,7 @@ Public Class JobTests
         End Using
         Assert.Equal("Chinese", DLH1000.LanguageSwitch.ReadDefaultLanguage())
         Assert.Equal(1, f.cboLanguage.SelectedIndex)
+        Assert.Equal({"设置", "热电偶"}, {f.tabSetting.Text, f.DataGridView1.Columns(2).HeaderText})
         f.Close()
         Settings.Reload()
         Assert.False(Settings.firstRunProgramer)
@@ -60,6 +61,19 @@ Public Class JobTests
         Assert.True(Until(Function() f.Lab_AV.Text <> "Avg Temp:"))
         Assert.Equal("Avg Temp:20.25", f.Lab_AV.Text)
         f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Job04_SwitchLanguage_ChangesTheTextsAndIsKept()
+        Fresh()
+        Dim f As DLH1000.main = OpenMain()
+        f.cboLanguage.SelectedIndex = 1
+        Assert.Equal({"设置", "选择语言", "热电偶"}, {f.tabSetting.Text, f.gboxSelectLanguage.Text, f.DataGridView1.Columns(2).HeaderText})
+        Assert.True(Until(Function() f.Lab_max.Text.StartsWith("最高温度:")))
+        f.Close()
+        Dim again As DLH1000.main = OpenMain()
+        Assert.Equal({"设置", "简体中文"}, {again.tabSetting.Text, again.cboLanguage.Text})
+        again.Close()
     End Sub
 
     <Theory>
