@@ -234,6 +234,24 @@ Public Class JobTests
     End Sub
 
     <Fact>
+    Public Sub Job10_Email_AlarmMailGoesOutPastTheEnvironmentLimitWhileTheThermocoupleShowsError()
+        Fresh("1023.75 45")
+        Using server As New SmtpListener()
+            Dim f As DLH1000.main = OpenMain()
+            Assert.True(Until(Function() f.Lab1000.Text = "ERRtype"))
+            f.TBhost.Text = "localhost"
+            f.TBemail.Text = "logger@localhost"
+            f.TBreceiveEmail.Text = "lab@localhost"
+            f.rabSendAlarm.Checked = True
+            f.timer_Email.Interval = 500
+            f.rabEmailSend.Checked = True
+            Assert.True(Until(Function() server.Mails.Count > 0))
+            f.rabEmailStop.Checked = True
+            f.Close()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Job11_Settings_SaveFolderChosenAndSavedIsWhereTheCsvLands()
         Dim dir As String = Fresh()
         Dim chosen As String = Directory.CreateDirectory(Path.Combine(dir, "chosen")).FullName

@@ -20,6 +20,8 @@ Module Ui
             f.Close()
         Next
         Settings.Reset()
+        DLH1000.main.TotalSend_ok = 0
+        DLH1000.main.Totalsend_err = 0
         Settings.firstRunProgramer = False
         Settings.ReadingInterval = 1
         Settings.RecordingInterval = 1
