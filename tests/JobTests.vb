@@ -206,13 +206,9 @@ Public Class JobTests
         Using server As New SmtpListener()
             Dim f As DLH1000.main = OpenMain()
             Assert.True(Until(Function() f.Lab75.Text = "20.25 C"))
-            f.TBhost.Text = "localhost"
-            f.TBemail.Text = "logger@localhost"
-            f.TBreceiveEmail.Text = "lab@localhost"
             f.txtprefix.Text = "Lab 2"
             f.rabSendserial.Checked = True
-            f.timer_Email.Interval = 1500
-            f.rabEmailSend.Checked = True
+            SendMailToLocalhost(f, 1500)
             Assert.True(Until(Function() f.labSendRatio.Text <> "0 success/0 total", 15))
             f.rabEmailStop.Checked = True
             Assert.Equal("1 success/1 total", f.labSendRatio.Text)
@@ -239,16 +235,21 @@ Public Class JobTests
         Using server As New SmtpListener()
             Dim f As DLH1000.main = OpenMain()
             Assert.True(Until(Function() f.Lab1000.Text = "ERRtype"))
-            f.TBhost.Text = "localhost"
-            f.TBemail.Text = "logger@localhost"
-            f.TBreceiveEmail.Text = "lab@localhost"
             f.rabSendAlarm.Checked = True
-            f.timer_Email.Interval = 500
-            f.rabEmailSend.Checked = True
+            SendMailToLocalhost(f, 500)
             Assert.True(Until(Function() server.Mails.Count > 0))
             f.rabEmailStop.Checked = True
             f.Close()
         End Using
+    End Sub
+
+    ''' <summary>Fills the Email tab for the local listener and starts sending every interval (ms).</summary>
+    Private Sub SendMailToLocalhost(ByVal f As DLH1000.main, ByVal interval As Integer)
+        f.TBhost.Text = "localhost"
+        f.TBemail.Text = "logger@localhost"
+        f.TBreceiveEmail.Text = "lab@localhost"
+        f.timer_Email.Interval = interval
+        f.rabEmailSend.Checked = True
     End Sub
 
     <Fact>
