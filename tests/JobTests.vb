@@ -73,6 +73,8 @@ Public Class JobTests
         f.Close()
         Dim again As DLH1000.main = OpenMain()
         Assert.Equal({"设置", "简体中文"}, {again.tabSetting.Text, again.cboLanguage.Text})
+        again.cboLanguage.SelectedIndex = 0
+        Assert.Equal({"Setting", "Exit", "Select Language"}, {again.tabSetting.Text, again.btnExit.Text, again.gboxSelectLanguage.Text})
         again.Close()
     End Sub
 
