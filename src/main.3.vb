@@ -493,7 +493,15 @@ Partial Public Class main
             LanguageSwitch.WriteDefaultLanguage(cboLanguage.SelectedValue)
             My.Settings.Save()
             LanguageSwitch.getNames(Me, cboLanguage.SelectedValue)
+            Dim oldShowText As Hashtable = htShowText
             htShowText = LanguageSwitch.ReadShowTextResource(Me.Name, cboLanguage.SelectedValue)
+            ' The max/min/avg labels keep their numbers; only their leading text changes.
+            For Each lab As Label In {Lab_max, Lab_min, Lab_AV, Lab1000max, Lab1000min, Lab1000ave}
+                For Each key As String In {"Max", "Min", "Avg"}
+                    Dim oldPrefix As String = indexHtValue(oldShowText, key)
+                    If oldPrefix <> "" AndAlso lab.Text.StartsWith(oldPrefix) Then lab.Text = indexHtValue(htShowText, key) & lab.Text.Substring(oldPrefix.Length)
+                Next
+            Next
             For Each column As DataGridViewColumn In DataGridView1.Columns
                 column.HeaderText = indexHtValue(htShowText, column.Name)
             Next

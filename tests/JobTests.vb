@@ -73,8 +73,11 @@ Public Class JobTests
         f.Close()
         Dim again As DLH1000.main = OpenMain()
         Assert.Equal({"设置", "简体中文"}, {again.tabSetting.Text, again.cboLanguage.Text})
+        Assert.True(Until(Function() again.Lab_min.Text.StartsWith("最低温度:")))
+        Dim minText As String = again.Lab_min.Text
         again.cboLanguage.SelectedIndex = 0
         Assert.Equal({"Setting", "Exit", "Select Language"}, {again.tabSetting.Text, again.btnExit.Text, again.gboxSelectLanguage.Text})
+        Assert.Equal(minText.Replace("最低温度:", "Min Temp:"), again.Lab_min.Text)
         again.Close()
     End Sub
 
