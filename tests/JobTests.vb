@@ -259,6 +259,11 @@ Public Class JobTests
 
     <Fact>
     Public Sub Job11_Settings_SaveFolderChosenAndSavedIsWhereTheCsvLands()
+        Defaults()
+        Settings.TSoundAlarm = True
+        Settings.Save()
+        Settings.Reload()
+        Assert.Equal("C:\DLH1000", Settings.SaveDir)
         Dim dir As String = Fresh()
         Dim chosen As String = Directory.CreateDirectory(Path.Combine(dir, "chosen")).FullName
         Dim f As DLH1000.main = OpenMain()

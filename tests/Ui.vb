@@ -19,7 +19,7 @@ Module Ui
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             f.Close()
         Next
-        Settings.Reset()
+        Defaults()
         DLH1000.main.TotalSend_ok = 0
         DLH1000.main.Totalsend_err = 0
         Settings.firstRunProgramer = False
@@ -42,6 +42,15 @@ Module Ui
         Environment.SetEnvironmentVariable("TH1000_DATA", data)
         Return dir
     End Function
+
+    ''' <summary>Settings back at their defaults: Mono's Settings.Reset() only reloads the saved ones, so their file goes.</summary>
+    Public Sub Defaults()
+        Dim local As String = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData)
+        For Each saved As String In Directory.GetDirectories(local, "DLH1000.Tests_*", SearchOption.AllDirectories)
+            Directory.Delete(saved, True)
+        Next
+        Settings.Reload()
+    End Sub
 
     ''' <summary>Pumps the window messages until the condition holds or the time is up.</summary>
     Public Function Until(ByVal condition As Func(Of Boolean), Optional ByVal seconds As Double = 10) As Boolean
