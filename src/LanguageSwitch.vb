@@ -96,15 +96,12 @@ Public Class LanguageSwitch
     ''' </summary>
     ''' <param name="lang"></param>
     Public Shared Sub WriteDefaultLanguage(ByVal lang As String)
-        Dim ds As New DataSet
-        ds.ReadXml(Application.StartupPath & "\languageConfig/LanguageDefine.xml")
-        Dim dt As DataTable
-        dt = ds.Tables("Language")
-        ' Only the first row of the "Language" table is changed. WriteXml then rewrites the whole
-        ' file from the DataSet, replacing the file that was read.
-        dt.Rows(0)("DefaultLanguage") = lang
-        ds.AcceptChanges()
-        ds.WriteXml(Application.StartupPath & "\languageConfig/LanguageDefine.xml")
+        Dim xmlDoc As New XmlDocument
+        xmlDoc.Load(Application.StartupPath & "\languageConfig/LanguageDefine.xml")
+        ' Only the root's DefaultLanguage text is changed, so the file keeps the shape that
+        ' ReadDefaultLanguage reads.
+        xmlDoc.DocumentElement.SelectSingleNode("DefaultLanguage").InnerText = lang
+        xmlDoc.Save(Application.StartupPath & "\languageConfig/LanguageDefine.xml")
 
     End Sub
 
@@ -267,6 +264,8 @@ Public Class LanguageSwitch
             ElseIf ctrl.GetType.ToString() = "System.Windows.Forms.GroupBox" Then
                 GetSubControls(ctrl.Controls, Htable)
             ElseIf ctrl.GetType.ToString() = "System.Windows.Forms.TabPage" Then
+                GetSubControls(ctrl.Controls, Htable)
+            ElseIf ctrl.GetType.ToString() = "System.Windows.Forms.TabControl" Then
                 GetSubControls(ctrl.Controls, Htable)
             End If
 
