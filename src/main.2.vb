@@ -258,9 +258,8 @@ Partial Public Class main
         max1000 = temp1000
         min1000 = temp1000
         av1000 = temp1000
-        ' These two exact values are treated as a thermocouple error, and no numbers are shown for
-        ' it.
-        If max1000 = 1023.75 Or max1000 = 1874.75 Then
+        ' The device's raw error value is a thermocouple error, and no numbers are shown for it.
+        If rawTemp = 1023.75 Then
             Lab1000.Text = "ERRtype"
             Lab1000.BackColor = Color.Brown
             Lab1000max.Text = indexHtValue(htShowText, "Max")

@@ -182,12 +182,6 @@ Partial Public Class main
         End If
 
         If threadFlag = True Then
-            Dim thread1 As New System.Threading.Thread(New System.Threading.ThreadStart(AddressOf threadRead))
-            ' Cleared before Start so later ticks launch no second read. threadRead sets it back
-            ' to True when the device call returns.
-            threadFlag = False
-            thread1.Start()
-
             If Read_flag = 0 Then
                 Lab75.ForeColor = Color.Red
                 Lab1000.ForeColor = Color.Red
@@ -247,7 +241,9 @@ Partial Public Class main
                 Lab_AV.Text = indexHtValue(htShowText, "Avg") & avtemp
 
                 'Read max temp
-                If Lab1000.Text = "1023.75 C" Or Lab1000.Text = "1874.75 F" Then
+                ' The device's error value is checked on the raw reading, before smoothing and
+                ' calibration change it.
+                If rawTemp = 1023.75 Then
 
                     My.Settings.Lab1000 = False
 
@@ -274,6 +270,18 @@ Partial Public Class main
                     Lab1000ave.Text = indexHtValue(htShowText, "Avg") & av1000
                 End If
             End If
+
+            If firstData Then
+                firstData = False
+                MaXMinAverage_firstData()
+            End If
+
+            ' The next read starts only now that this tick is done with the shared temperature
+            ' fields. threadFlag is cleared before Start so later ticks launch no second read;
+            ' threadRead sets it back to True once it has written its reading.
+            Dim thread1 As New System.Threading.Thread(New System.Threading.ThreadStart(AddressOf threadRead))
+            threadFlag = False
+            thread1.Start()
         End If
         ' Val reads only the leading number, so "23.60 C" compares as 23.6 and "ERRtype" as 0.
         ' Limits are compared in whichever unit is displayed. This runs every tick, so an alarm
@@ -300,11 +308,6 @@ Partial Public Class main
             If chkEAExe.Checked Then
                 executeFile(txtEExePath.Text)
             End If
-        End If
-
-        If firstData Then
-            firstData = False
-            MaXMinAverage_firstData()
         End If
 
     End Sub
@@ -341,9 +344,7 @@ Partial Public Class main
         PublicSPContorl.GetTH1000Too(atemp, ab)
         Temp_Buffer = ab
         temp1000 = atemp
-        ' Set before smoothing, so the next tick may start another read while these fields are
-        ' still being written.
-        threadFlag = True
+        rawTemp = atemp
         If firstRead Then
             lastTemp = temp1000
             lastEnvir = Temp_Buffer
@@ -366,6 +367,7 @@ Partial Public Class main
             firstThreadRead = False
             firstData = True
         End If
+        threadFlag = True
     End Sub
 
 

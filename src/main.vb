@@ -103,6 +103,7 @@ Partial Public Class main
     ''' </summary>
     Dim lastTemp As Double
     Dim lastEnvir As Double
+    Dim rawTemp As Double
     Dim timeCount As Integer = 0
     Dim SendMailFailedForColor As Boolean = True
     ''' <summary>

@@ -122,15 +122,31 @@ Public Class JobTests
         f.Close()
     End Sub
 
+    <Fact>
+    Public Sub Job06_Reading_IsCalibratedOnceWhileTheNextIsRead()
+        Fresh("30 20")
+        Settings.ThermometerOffset = 10
+        Settings.ThermometerGain = 2
+        Dim f As DLH1000.main = OpenMain()
+        Dim shown As New List(Of String)
+        AddHandler f.Lab1000.TextChanged, Sub() shown.Add(f.Lab1000.Text)
+        ' many ticks, each meeting the read it starts
+        f.Timer_sensor.Interval = 10
+        Until(Function() False, 2)
+        f.Close()
+        Assert.Equal({"80.00 C"}, shown.Distinct())
+    End Sub
+
     <Theory>
     <InlineData("100 0", 1, "212.00 F", "32.00 F")>
     <InlineData("1023.75 20", 0, "ERRtype", "20.00 C")>
-    Public Sub Job06_Reading_ShowsTheUnitAndTheThermocoupleError(line As String, unit As Integer, thermocouple As String, environment As String)
-        Fresh(line)
+    <InlineData("25 20,1023.75 20", 0, "ERRtype", "20.00 C")>
+    Public Sub Job06_Reading_ShowsTheUnitAndTheThermocoupleError(lines As String, unit As Integer, thermocouple As String, environment As String)
+        Fresh(lines.Split(","c))
         Settings.Temp_UnitCF = unit
         Dim f As DLH1000.main = OpenMain()
-        Assert.True(Until(Function() f.Lab75.Text = environment))
-        Assert.Equal(thermocouple, f.Lab1000.Text)
+        Assert.True(Until(Function() f.Lab1000.Text = thermocouple))
+        Assert.Equal(environment, f.Lab75.Text)
         f.Close()
     End Sub
 

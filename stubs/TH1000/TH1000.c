@@ -7,12 +7,10 @@
  *                each GetTH1000Too hands back the next line, and the last pair at its end
  *   TH1000_ID    what register 0x58 answers in ReadValue (default 0x5B)
  *   TH1000_ERR   what GetLastErr answers (default 0)
- * Like the device's own conversion, a reading takes a moment (50 ms).
  */
 #include <stdio.h>
 #include <stdlib.h>
 #include <string.h>
-#include <unistd.h>
 
 static FILE *data;
 static char dataPath[4096];
@@ -41,7 +39,6 @@ double GetTH1000Too(double *TH, double *LM)
     char line[256];
     double th, lm;
 
-    usleep(50000);
     if (path && strcmp(path, dataPath) != 0) {
         /* a new data file starts from its first line */
         if (data) fclose(data);
