@@ -517,9 +517,8 @@ Partial Public Class main
     End Sub
 
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
-        ' Text is converted implicitly to the setting types. A non-numeric entry throws, and the
-        ' Catch skips the remaining assignments and Save, while earlier settings stay changed in
-        ' memory.
+        ' Text is converted implicitly to the setting types. A non-numeric entry throws; the Catch
+        ' tells the user and drops the settings changed before it, so nothing is half saved.
         Try
             My.Settings.errorT1000 = TB_couple.Text
             My.Settings.ErrorRepair = TB_err.Text
@@ -553,8 +552,8 @@ Partial Public Class main
             MessageBox.Show(indexHtValue(htShowText, "savesuccess"))
 
         Catch ex As Exception
-
-
+            My.Settings.Reload()
+            MessageBox.Show(ex.Message)
         End Try
 
     End Sub

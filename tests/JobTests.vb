@@ -294,13 +294,14 @@ Public Class JobTests
             Assert.Single(d.Seen)
         End Using
         Assert.True(Until(Function() Directory.GetFiles(chosen, "DLH1000*.csv").Any()))
-        ' a non-numeric entry stops the save before it is kept
-        f.txtTherUpper.Text = "abc"
+        ' a non-numeric entry is told and stops the save, and no setting stays half changed
         f.txtEnviUpper.Text = "33"
+        f.txtTherGain.Text = "abc"
         Using d As New Dialogs()
             f.btnOK.PerformClick()
-            Assert.Empty(d.Seen)
+            Assert.Single(d.Seen)
         End Using
+        Assert.Equal(40, Settings.EnviUpper)
         f.Close()
         Settings.Reload()
         Assert.Equal({chosen, "100", "40"}, {Settings.SaveDir, Settings.TherUpper.ToString(), Settings.EnviUpper.ToString()})
