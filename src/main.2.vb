@@ -186,11 +186,10 @@ Partial Public Class main
         ' password, receiver, subject prefix. Missing trailing parts leave their slots Nothing.
         part = My.Settings.EmailSetting.Split("^")
         Dim i As Integer
-
-        For i = 0 To part.Length - 1
-            emailSetup(i) = part(i)
-        Next
         Try
+            For i = 0 To part.Length - 1
+                emailSetup(i) = part(i)
+            Next
 
 
             TBhost.Text = emailSetup(0)

@@ -609,28 +609,30 @@ Partial Public Class main
     End Sub
 
     ''' <summary>
-    ''' Runs on a background thread. The counters are updated from whichever send thread finishes,
-    ''' and the label goes through SetText.
+    ''' Runs on a background thread. The counters are updated atomically from whichever send
+    ''' thread finishes, and the label goes through SetText.
     ''' </summary>
     Private Sub sendEmial(ByVal Mbody As String)
         'send email
         Try
-            Dim smtp As New SmtpClient()
-            smtp.Host = TBhost.Text
-            smtp.UseDefaultCredentials = False
-            smtp.Credentials = New System.Net.NetworkCredential(TBname.Text, TBpassword.Text)
-            smtp.DeliveryMethod = SmtpDeliveryMethod.Network
-            Dim Msg As New MailMessage(TBemail.Text, TBreceiveEmail.Text)
-            Msg.Subject = txtprefix.Text
-            Msg.Body = Mbody
-            Msg.BodyEncoding = Encoding.UTF8
+            Using smtp As New SmtpClient()
+                smtp.Host = TBhost.Text
+                smtp.UseDefaultCredentials = False
+                smtp.Credentials = New System.Net.NetworkCredential(TBname.Text, TBpassword.Text)
+                smtp.DeliveryMethod = SmtpDeliveryMethod.Network
+                Using Msg As New MailMessage(TBemail.Text, TBreceiveEmail.Text)
+                    Msg.Subject = txtprefix.Text
+                    Msg.Body = Mbody
+                    Msg.BodyEncoding = Encoding.UTF8
 
 
-            Msg.IsBodyHtml = True
-            smtp.Send(Msg)
-            TotalSend_ok = TotalSend_ok + 1
+                    Msg.IsBodyHtml = True
+                    smtp.Send(Msg)
+                End Using
+            End Using
+            System.Threading.Interlocked.Increment(TotalSend_ok)
         Catch ex As Exception
-            Totalsend_err = Totalsend_err + 1
+            System.Threading.Interlocked.Increment(Totalsend_err)
         End Try
         ' Shows e.g. "3 success/4 total".
         SetText(TotalSend_ok & " " & indexHtValue(htShowText, "success") & "/" & TotalSend_ok + Totalsend_err & " " & indexHtValue(htShowText, "total"))
