@@ -344,6 +344,8 @@ Partial Public Class main
         PublicSPContorl.GetTH1000Too(atemp, ab)
         Temp_Buffer = ab
         temp1000 = atemp
+        ' After an error reading, the thermocouple's smoothing starts again from the new reading.
+        If rawTemp = 1023.75 Then lastTemp = temp1000
         rawTemp = atemp
         If firstRead Then
             lastTemp = temp1000

@@ -151,6 +151,17 @@ Public Class JobTests
     End Sub
 
     <Fact>
+    Public Sub Job06_Reading_AfterTheThermocoupleErrorShowsTheNewReading()
+        Fresh("25 20", "1023.75 20", "25 20")
+        Dim f As DLH1000.main = OpenMain()
+        Dim errorSeen As Boolean = False
+        AddHandler f.Lab1000.TextChanged, Sub() errorSeen = errorSeen OrElse f.Lab1000.Text = "ERRtype"
+        Assert.True(Until(Function() errorSeen AndAlso f.Lab1000.Text <> "ERRtype"))
+        Assert.Equal("25.00 C", f.Lab1000.Text)
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub Job06_Reading_StopsOnStopAndOnADeviceError()
         Fresh()
         Dim f As DLH1000.main = OpenMain()
