@@ -7,7 +7,6 @@ Imports System.xml
 Imports DLH1000.globalVariable
 
 Imports System.IO.File
-Imports DLH1000.ArryUsb
 
 
 Partial Public Class main
