@@ -570,14 +570,14 @@ Partial Public Class main
         ' Each send runs on its own background thread and receives timeString, which has the
         ' timestamp appended.
         If rabSendserial.Checked Then
-            Dim sThread As New System.Threading.Thread(AddressOf sendEmial)
+            Dim sThread As New System.Threading.Thread(AddressOf sendEmail)
             sThread.IsBackground = True
             sThread.Start(timeString)
         ElseIf rabSendAlarm.Checked Then
             ' With the thermocouple in error, only the ambient limits decide.
             If Lab1000.Text = "ERRtype" Then
                 If Val(Lab75.Text) <= Val(txtEnviLower.Text) Or Val(Lab75.Text) >= Val(txtEnviUpper.Text) Then
-                    Dim sThread As New System.Threading.Thread(AddressOf sendEmial)
+                    Dim sThread As New System.Threading.Thread(AddressOf sendEmail)
                     sThread.IsBackground = True
                     sThread.Start(timeString)
                 End If
@@ -586,7 +586,7 @@ Partial Public Class main
                 ' so a value equal to a limit mails but plays no sound.
                 If Val(Lab1000.Text) <= Val(txtTherLower.Text) Or Val(Lab1000.Text) >= Val(txtTherUpper.Text) _
                 Or Val(Lab75.Text) <= Val(txtEnviLower.Text) Or Val(Lab75.Text) >= Val(txtEnviUpper.Text) Then
-                    Dim sThread As New System.Threading.Thread(AddressOf sendEmial)
+                    Dim sThread As New System.Threading.Thread(AddressOf sendEmail)
                     sThread.IsBackground = True
                     sThread.Start(timeString)
                 End If
@@ -614,7 +614,7 @@ Partial Public Class main
     ''' Runs on a background thread. The counters are updated atomically from whichever send
     ''' thread finishes, and the label goes through SetText.
     ''' </summary>
-    Private Sub sendEmial(ByVal Mbody As String)
+    Private Sub sendEmail(ByVal Mbody As String)
         'send email
         Try
             Using smtp As New SmtpClient()
