@@ -561,11 +561,9 @@ Partial Public Class main
     End Sub
 
     Private Sub timer_Email_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timer_Email.Tick
-        Dim Mbody As String = ""
         Dim timeString As String = ""
 
         timeString = "DLH1000:" + indexHtValue(htShowText, "Thermocouple") + ":" + Lab1000.Text + " " + indexHtValue(htShowText, "Environment") + ":" + Lab75.Text
-        Mbody = txtprefix.Text & " " & timeString
         timeString = timeString & "  " & indexHtValue(htShowText, "Time") & ":" & System.DateTime.Now
         ' Each send runs on its own background thread and receives timeString, which has the
         ' timestamp appended.
