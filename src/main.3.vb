@@ -336,17 +336,17 @@ Partial Public Class main
     End Sub
 
     Public Sub threadRead()
-        Dim atemp As Double
-        Dim ab As Double
-        atemp = temp1000
-        ab = Temp_Buffer
+        Dim newTemp As Double
+        Dim newEnvir As Double
+        newTemp = temp1000
+        newEnvir = Temp_Buffer
 
-        PublicSPContorl.GetTH1000Too(atemp, ab)
-        Temp_Buffer = ab
-        temp1000 = atemp
+        PublicSPContorl.GetTH1000Too(newTemp, newEnvir)
+        Temp_Buffer = newEnvir
+        temp1000 = newTemp
         ' After an error reading, the thermocouple's smoothing starts again from the new reading.
         If rawTemp = 1023.75 Then lastTemp = temp1000
-        rawTemp = atemp
+        rawTemp = newTemp
         If firstRead Then
             lastTemp = temp1000
             lastEnvir = Temp_Buffer
