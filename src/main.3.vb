@@ -220,7 +220,7 @@ Partial Public Class main
                     Lab1000.Text = Format(temp1000, "##0.00") & " C"
                     Lab75.Text = Format(Temp_Buffer, "##0.00") & " C"
                 End If
-                fistReadValue = True
+                firstValueShown = True
                 NotifyIcon1.Text = Lab1000.Text
                 'Read Max Temp
                 If Temp_Buffer > maxTEMP Then
@@ -392,7 +392,7 @@ Partial Public Class main
     Private Sub TimerLogData_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerLogData.Tick
         ' Rows are added only while reading is on and at least one value has been shown. ListCurve
         ' numbers the grid row, the CSV NO column and the chart X.
-        If rabRead.Checked = True And fistReadValue Then
+        If rabRead.Checked = True And firstValueShown Then
             ListCurve = ListCurve + 1
             DataGridView1.Rows.Add(ListCurve, System.DateTime.Now, Lab1000.Text,
                 Lab75.Text)

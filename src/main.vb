@@ -120,7 +120,7 @@ Partial Public Class main
     Public Shared CHic As String
     Public RecordTimeInterval As Integer = 0
     Dim recorTimeCount As Integer = 0
-    Private fistReadValue As Boolean = False
+    Private firstValueShown As Boolean = False
     Private firstData As Boolean = False
     Private firstThreadRead As Boolean = True
     Private threadFlag As Boolean = True
