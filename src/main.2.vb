@@ -60,7 +60,7 @@ Partial Public Class main
         Dim de As DictionaryEntry
         For Each de In ht
             If de.Key = key Then
-                Return CStr(de.Value)
+                Return de.Value
             End If
         Next
         Return Nothing
