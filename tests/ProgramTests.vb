@@ -1,8 +1,8 @@
-' One test a job of shared/JOBS.md, through main as the program itself joins it.
-Public Class JobTests
+' Each test uses the program through its own windows, joined as the program itself joins them.
+Public Class ProgramTests
 
     <Fact>
-    Public Sub Job01_Start_ShowsSplashFromAssemblyInfoThenMain()
+    Public Sub Start_ShowsSplashFromAssemblyInfoThenMain()
         Fresh()
         Dim splash As String = Nothing
         Dim mainSeen As Boolean = False
@@ -25,7 +25,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job02_FirstRun_AsksForLanguageOnceAndKeepsIt()
+    Public Sub FirstRun_AsksForLanguageOnceAndKeepsIt()
         Fresh()
         Settings.firstRunProgramer = True
         Settings.Save()
@@ -53,7 +53,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job03_Texts_ComeFromTheLanguageFileAndEnglishWhereItIsMissing()
+    Public Sub Texts_ComeFromTheLanguageFileAndEnglishWhereItIsMissing()
         Fresh()
         DLH1000.LanguageSwitch.WriteDefaultLanguage("French")
         Dim f As DLH1000.main = OpenMain()
@@ -64,7 +64,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job04_SwitchLanguage_ChangesTheTextsAndIsKept()
+    Public Sub SwitchLanguage_ChangesTheTextsAndIsKept()
         Fresh()
         Dim f As DLH1000.main = OpenMain()
         f.cboLanguage.SelectedIndex = 1
@@ -86,7 +86,7 @@ Public Class JobTests
     <InlineData("-1", Nothing, "Open error", "Waiting", 1)>
     <InlineData("0", Nothing, "Device error", "Waiting", 1)>
     <InlineData(Nothing, "0x10", "COM3", "ERRtype", 0)>
-    Public Sub Job05_Device_IsOpenedAndChecked(port As String, id As String, com As String, state As String, boxes As Integer)
+    Public Sub Device_IsOpenedAndChecked(port As String, id As String, com As String, state As String, boxes As Integer)
         Fresh()
         Environment.SetEnvironmentVariable("TH1000_PORT", port)
         Environment.SetEnvironmentVariable("TH1000_ID", id)
@@ -101,7 +101,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job06_Reading_IsSmoothedCalibratedAndSummed()
+    Public Sub Reading_IsSmoothedCalibratedAndSummed()
         Fresh("30 20", "34 24")
         Settings.ThermometerOffset = -1
         Settings.ThermometerGain = 1.5
@@ -123,7 +123,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job06_Reading_IsCalibratedOnceWhileTheNextIsRead()
+    Public Sub Reading_IsCalibratedOnceWhileTheNextIsRead()
         Fresh("30 20")
         Settings.ThermometerOffset = 10
         Settings.ThermometerGain = 2
@@ -141,7 +141,7 @@ Public Class JobTests
     <InlineData("100 0", 1, "212.00 F", "32.00 F")>
     <InlineData("1023.75 20", 0, "ERRtype", "20.00 C")>
     <InlineData("25 20,1023.75 20", 0, "ERRtype", "20.00 C")>
-    Public Sub Job06_Reading_ShowsTheUnitAndTheThermocoupleError(lines As String, unit As Integer, thermocouple As String, environment As String)
+    Public Sub Reading_ShowsTheUnitAndTheThermocoupleError(lines As String, unit As Integer, thermocouple As String, environment As String)
         Fresh(lines.Split(","c))
         Settings.Temp_UnitCF = unit
         Dim f As DLH1000.main = OpenMain()
@@ -151,7 +151,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job06_Reading_AfterTheThermocoupleErrorShowsTheNewReading()
+    Public Sub Reading_AfterTheThermocoupleErrorShowsTheNewReading()
         Fresh("25 20", "1023.75 20", "25 20")
         Dim f As DLH1000.main = OpenMain()
         Dim errorSeen As Boolean = False
@@ -162,7 +162,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job06_Reading_StopsOnStopAndOnADeviceError()
+    Public Sub Reading_StopsOnStopAndOnADeviceError()
         Fresh()
         Dim f As DLH1000.main = OpenMain()
         f.rabStop.Checked = True
@@ -179,7 +179,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job07_Alarm_RunsTheChosenProgramPastALimitAndKeepsTheChoice()
+    Public Sub Alarm_RunsTheChosenProgramPastALimitAndKeepsTheChoice()
         Dim dir As String = Fresh()
         Dim program As String = Path.Combine(dir, "alarm.exe")
         Dim marker As String = Path.Combine(dir, "alarm-ran")
@@ -202,7 +202,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job08_Logging_AddsGridRowCurvePointAndCsvRow()
+    Public Sub Logging_AddsGridRowCurvePointAndCsvRow()
         Dim dir As String = Fresh()
         Settings.RecordFile = True
         Dim f As DLH1000.main = OpenMain()
@@ -219,7 +219,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job09_ShowData_ShowsTheChosenCsv()
+    Public Sub ShowData_ShowsTheChosenCsv()
         Dim dir As String = Fresh()
         Dim csv As String = Path.Combine(dir, "DLH1000-old.csv")
         File.WriteAllText(csv, "NO,       DateTime" & vbLf & "1    then   25.50 C" & vbLf)
@@ -233,7 +233,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job10_Email_ReportIsSentOverSmtpAndSettingsKept()
+    Public Sub Email_ReportIsSentOverSmtpAndSettingsKept()
         Fresh()
         Using server As New SmtpListener()
             Dim f As DLH1000.main = OpenMain()
@@ -262,7 +262,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job10_Email_AlarmMailGoesOutPastTheEnvironmentLimitWhileTheThermocoupleShowsError()
+    Public Sub Email_AlarmMailGoesOutPastTheEnvironmentLimitWhileTheThermocoupleShowsError()
         Fresh("1023.75 45")
         Using server As New SmtpListener()
             Dim f As DLH1000.main = OpenMain()
@@ -285,7 +285,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job11_Settings_SaveFolderChosenAndSavedIsWhereTheCsvLands()
+    Public Sub Settings_SaveFolderChosenAndSavedIsWhereTheCsvLands()
         Defaults()
         Settings.TSoundAlarm = True
         Settings.Save()
@@ -319,7 +319,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job12_StartupMode_AutoLogStartsLoggingMailAndRecording()
+    Public Sub StartupMode_AutoLogStartsLoggingMailAndRecording()
         Fresh()
         Dim f As DLH1000.main = OpenMain()
         f.rabLogAuto.Checked = True
@@ -332,7 +332,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job13_Exit_ClosesTheWindow()
+    Public Sub Exit_ClosesTheWindow()
         Fresh()
         Dim f As DLH1000.main = OpenMain()
         f.btnExit.PerformClick()
